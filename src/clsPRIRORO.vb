@@ -37,8 +37,8 @@ Public Class clsPriroro
     Public Companies As DataTable
 
     Public PartnerID As String
-    Public LeadIns As String
-    Public LeadOuts As String
+    Public LeadIns As String = "("
+    Public LeadOuts As String = ")"
 
     ''' <summary>
     ''' Returns Nothing when the user list cannot be fetched, the path is empty or the folder does

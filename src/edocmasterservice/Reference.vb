@@ -270,4 +270,44 @@ Namespace edocmasterservice
         End Property
     End Class
     
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub CreateCompanyCompletedEventHandler(ByVal sender As Object, ByVal e As CreateCompanyCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub AlterCompanyCompletedEventHandler(ByVal sender As Object, ByVal e As AlterCompanyCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub PriroroAddUserLinkCompletedEventHandler(ByVal sender As Object, ByVal e As PriroroAddUserLinkCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub PriroroAddSiteUserCompletedEventHandler(ByVal sender As Object, ByVal e As PriroroAddSiteUserCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub CreateDocumentTypeCompletedEventHandler(ByVal sender As Object, ByVal e As CreateDocumentTypeCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetPriroRoGuestDocListCompletedEventHandler(ByVal sender As Object, ByVal e As GetPriroRoGuestDocListCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetPriroRoUserDocListCompletedEventHandler(ByVal sender As Object, ByVal e As GetPriroRoUserDocListCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetDocTypeListCompletedEventHandler(ByVal sender As Object, ByVal e As GetDocTypeListCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetPartnerInfoCompletedEventHandler(ByVal sender As Object, ByVal e As GetPartnerInfoCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetCompanyFromDNNCompletedEventHandler(ByVal sender As Object, ByVal e As GetCompanyFromDNNCompletedEventArgs)
+    
 End Namespace
