@@ -1,0 +1,19 @@
+#!/usr/bin/env bash
+# Installs what is missing (Debian packages, NuGet restore), builds the program, the stand-ins and
+# the tests, starts the stand-in deposit server and runs the tests under Xvfb.
+set -u
+cd "$(dirname "$0")"
+. ./setup.sh || exit 1
+
+work=$(mktemp -d)
+export XDG_DATA_HOME="$work/xdg" DEPOSIT_DATA="$work/deposit"
+mono stubs/server/bin/Debug/net48/DepositServer.exe 8731 "$DEPOSIT_DATA" > "$work/server.log" 2>&1 &
+server=$!
+trap 'kill $server 2>/dev/null' EXIT
+for i in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/8731) 2>/dev/null && break; sleep 0.2; done
+
+xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" dotnet test tests/BraleRo.Tests.vbproj --no-build \
+    --blame-hang-timeout 5m --blame-hang-dump-type none 2>&1 | tee "$work/test.log"
+status=${PIPESTATUS[0]}
+sed -nE 's/.*(Passed|Failed)! +- Failed: +([0-9]+), Passed: +([0-9]+).*/\3 passed, \2 failed/p' "$work/test.log"
+exit $status
