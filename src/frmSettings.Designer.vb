@@ -36,6 +36,7 @@ Partial Class frmSettings
         Me.cmdOK = New DevExpress.XtraEditors.SimpleButton
         Me.cmdCancel = New DevExpress.XtraEditors.SimpleButton
         Me.LabelControl3 = New DevExpress.XtraEditors.LabelControl
+        Me.cmdRemoveCompanies = New DevExpress.XtraEditors.SimpleButton
         CType(Me.PanelControl2, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelControl2.SuspendLayout()
         CType(Me.pbHeader, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -204,6 +205,19 @@ Partial Class frmSettings
         Me.cmdCancel.TabIndex = 34
         Me.cmdCancel.Text = "Cancel"
         '
+        'cmdRemoveCompanies
+        '
+        Me.cmdRemoveCompanies.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.cmdRemoveCompanies.Appearance.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdRemoveCompanies.Appearance.Options.UseFont = True
+        Me.cmdRemoveCompanies.Appearance.Options.UseTextOptions = True
+        Me.cmdRemoveCompanies.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
+        Me.cmdRemoveCompanies.Location = New System.Drawing.Point(6, 289)
+        Me.cmdRemoveCompanies.Name = "cmdRemoveCompanies"
+        Me.cmdRemoveCompanies.Size = New System.Drawing.Size(87, 39)
+        Me.cmdRemoveCompanies.TabIndex = 35
+        Me.cmdRemoveCompanies.Text = "Restore Defaults"
+        '
         'LabelControl3
         '
         Me.LabelControl3.Appearance.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -223,6 +237,7 @@ Partial Class frmSettings
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(309, 333)
+        Me.Controls.Add(Me.cmdRemoveCompanies)
         Me.Controls.Add(Me.cmdOK)
         Me.Controls.Add(Me.cmdCancel)
         Me.Controls.Add(Me.PanelControl2)
@@ -259,4 +274,5 @@ Partial Class frmSettings
     Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents txtLeadIns As DevExpress.XtraEditors.TextEdit
     Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmdRemoveCompanies As DevExpress.XtraEditors.SimpleButton
 End Class

@@ -32,7 +32,7 @@ Public Class frmSettings
         ' unlock it.
         txtPartnerID.Enabled = True
     End Sub
-    Private Sub cmdRemoveCompanies_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdRemoveCompanies_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRemoveCompanies.Click
         If PRIRORO.DeleteCompanies Then Reset = True : Me.Close()
     End Sub
 End Class

@@ -125,6 +125,17 @@ Public Class Robot
                End Function
     End Function
 
+    ''' <summary>A step that types FullPath into the next Save As dialog and saves.</summary>
+    Public Shared Function SaveAs(ByVal FullPath As String) As Func(Of Robot, Boolean)
+        Return Function(r)
+                   Dim d As Form = Application.OpenForms.Cast(Of Form).ToList().FirstOrDefault(Function(f) f.Visible AndAlso f.Text = "Save As")
+                   If d Is Nothing Then Return False
+                   d.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = FullPath
+                   ClickLater(d.Controls.OfType(Of Button).First(Function(b) b.Text = "Save"))
+                   Return True
+               End Function
+    End Function
+
     Private Sub Ticker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Ticker.Tick
         If Busy OrElse Steps.Count = 0 Then Return
         Busy = True

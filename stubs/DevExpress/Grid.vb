@@ -92,7 +92,7 @@ Namespace DevExpress.XtraGrid
             For Each gc As GridColumn In mMainView.Columns.Where(Function(c) c.Visible).OrderBy(Function(c) c.VisibleIndex)
                 Dim col As DataGridViewColumn
                 If TypeOf gc.ColumnEdit Is RepositoryItemCheckEdit Then
-                    col = New DataGridViewImageColumn With {.ValueType = GetType(Object)}
+                    col = New DataGridViewImageColumn With {.ValueType = GetType(Object), .ImageLayout = DataGridViewImageCellLayout.Zoom}
                 Else
                     col = New DataGridViewTextBoxColumn With {.SortMode = DataGridViewColumnSortMode.Automatic}
                     col.DefaultCellStyle.Format = gc.DisplayFormat.FormatString

@@ -121,6 +121,7 @@ Namespace DevExpress.Utils
             If Not StaticInfo.ContainsKey(Control) Then
                 AddHandler Control.MouseMove, Sub(s, e) ShowFor(Control, e.Location)
                 AddHandler Control.MouseLeave, Sub(s, e) HideHint(Control)
+                AddHandler Control.MouseDown, Sub(s, e) HideHint(Control)
             End If
             StaticInfo(Control) = Info
         End Sub
