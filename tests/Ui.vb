@@ -119,7 +119,7 @@ Public Class Robot
     Public Shared Function OnForm(Of T As Form)(ByVal Act As Action(Of T)) As Func(Of Robot, Boolean)
         Return Function(r)
                    Dim f As T = Visible(Of T)()
-                   If f Is Nothing Then Return False
+                   If f Is Nothing OrElse MessageBoxes().Count > 0 Then Return False
                    Act(f)
                    Return True
                End Function

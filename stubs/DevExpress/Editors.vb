@@ -317,11 +317,28 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
+    ''' <summary>A list box that, bound to a list, keeps an item selected, the first one by default.</summary>
     Public Class ListBoxControl
         Inherits ListBox
         Implements ISupportInitialize
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Shadows Property BorderStyle As BorderStyles
+
+        Protected Overrides Sub OnDataSourceChanged(ByVal e As EventArgs)
+            MyBase.OnDataSourceChanged(e)
+            SelectFirst()
+        End Sub
+        Protected Overrides Sub OnDisplayMemberChanged(ByVal e As EventArgs)
+            MyBase.OnDisplayMemberChanged(e)
+            SelectFirst()
+        End Sub
+        Protected Overrides Sub OnValueMemberChanged(ByVal e As EventArgs)
+            MyBase.OnValueMemberChanged(e)
+            SelectFirst()
+        End Sub
+        Private Sub SelectFirst()
+            If DataSource IsNot Nothing AndAlso SelectedIndex < 0 AndAlso Items.Count > 0 Then SelectedIndex = 0
+        End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
