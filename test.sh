@@ -11,9 +11,14 @@ mono stubs/server/bin/Debug/net48/DepositServer.exe 8731 "$DEPOSIT_DATA" > "$wor
 server=$!
 trap 'kill $server 2>/dev/null' EXIT
 for i in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/8731) 2>/dev/null && break; sleep 0.2; done
+kill -0 $server 2>/dev/null || { cat "$work/server.log"; echo "the stand-in server did not start (is port 8731 taken?)"; exit 1; }
 
 xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" dotnet test tests/BraleRo.Tests.vbproj --no-build \
-    --blame-hang-timeout 5m --blame-hang-dump-type none 2>&1 | tee "$work/test.log"
+    --blame-hang-timeout 2m --blame-hang-dump-type none 2>&1 | tee "$work/test.log"
 status=${PIPESTATUS[0]}
-sed -nE 's/.*(Passed|Failed)! +- Failed: +([0-9]+), Passed: +([0-9]+).*/\3 passed, \2 failed/p' "$work/test.log"
+if grep -q "Test Run Aborted" "$work/test.log"; then
+    echo "test run aborted"
+else
+    sed -nE 's/.*(Passed|Failed)! +- Failed: +([0-9]+), Passed: +([0-9]+).*/\3 passed, \2 failed/p' "$work/test.log"
+fi
 exit $status

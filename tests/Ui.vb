@@ -39,6 +39,21 @@ Public Module Ui
         Return p
     End Function
 
+    ''' <summary>Signs in and opens the main window, as frmCompanies' OK does.</summary>
+    Public Function OpenMain(ByVal Ref As String, ByVal Password As String, ByVal Name As String, Optional ByVal Folder As String = "", Optional ByVal DocType As String = "0none") As BraleRo.frmMain
+        SignIn(Ref, Password, Name, Folder, DocType)
+        BraleRo.clsGlobals.MainForm = New BraleRo.frmMain
+        BraleRo.clsGlobals.MainForm.Show()
+        Application.DoEvents()
+        Return BraleRo.clsGlobals.MainForm
+    End Function
+
+    ''' <summary>The user and status the main window's grid shows for each file name.</summary>
+    Public Function Listed(ByVal m As BraleRo.frmMain) As Dictionary(Of String, String)
+        Return Enumerable.Range(0, m.gridFiles.Rows.Count).Select(Function(i) m.gvFiles.GetDataRow(i)) _
+            .ToDictionary(Function(r) CStr(r("filename")), Function(r) CStr(r("user") & "|" & r("status")))
+    End Function
+
     Public Function NewFolder() As String
         Dim d As String = Path.Combine(Path.GetTempPath(), "brt_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(d)
@@ -125,10 +140,10 @@ Public Class Robot
                End Function
     End Function
 
-    ''' <summary>A step that types FullPath into the next Save As dialog and saves.</summary>
+    ''' <summary>A step that types FullPath into the next file dialog and saves.</summary>
     Public Shared Function SaveAs(ByVal FullPath As String) As Func(Of Robot, Boolean)
         Return Function(r)
-                   Dim d As Form = Application.OpenForms.Cast(Of Form).ToList().FirstOrDefault(Function(f) f.Visible AndAlso f.Text = "Save As")
+                   Dim d As Form = Application.OpenForms.Cast(Of Form).ToList().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "DialogForm")
                    If d Is Nothing Then Return False
                    d.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = FullPath
                    ClickLater(d.Controls.OfType(Of Button).First(Function(b) b.Text = "Save"))

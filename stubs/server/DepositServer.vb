@@ -1,8 +1,9 @@
 ' Stand-in for the remote deposit server, which can't be had here. Serves the deposit service
 ' (priroRo, namespace http://lanlavia.example/) and its master service (priroRoMaster, namespace
 ' http://lanlavia.com/) over SOAP on this machine, with the operations the BraleRo client calls.
-' Companies, users, document types and earlier uploads come from seed.xml and are kept in memory;
-' each finished upload is also written under the data folder.
+' Companies, users, document types and earlier uploads come from seed.xml; the server keeps them,
+' with the users and documents it adds, in state.xml in its data folder, and writes each finished
+' upload there too.
 '
 ' Usage: DepositServer [port] [data folder] [seed file]   (defaults: 8731, ./data, seed.xml beside it)
 Imports System.IO
@@ -25,7 +26,8 @@ Module DepositServer
         Dim Here As String = AppDomain.CurrentDomain.BaseDirectory
         DataFolder = Path.GetFullPath(If(args.Length > 1, args(1), Path.Combine(Here, "data")))
         MakeTables()
-        Data.ReadXml(If(args.Length > 2, args(2), Path.Combine(Here, "seed.xml")), XmlReadMode.IgnoreSchema)
+        Dim State As String = Path.Combine(DataFolder, "state.xml")
+        Data.ReadXml(If(File.Exists(State), State, If(args.Length > 2, args(2), Path.Combine(Here, "seed.xml"))), XmlReadMode.IgnoreSchema)
         Data.AcceptChanges()
 
         Dim Listener As New HttpListener
@@ -91,6 +93,11 @@ Module DepositServer
         Dim Ns As String = If(Call1 Is Nothing, "", Call1.NamespaceURI)
         Console.WriteLine(Ns & Op)
         Dim Result As DataSet = Run(Ns, Op, Args)
+        If Data.HasChanges() Then
+            Directory.CreateDirectory(DataFolder)
+            Data.WriteXml(Path.Combine(DataFolder, "state.xml"))
+            Data.AcceptChanges()
+        End If
 
         Dim Text As New StringBuilder
         Dim Settings As New XmlWriterSettings With {.Encoding = New UTF8Encoding(False), .OmitXmlDeclaration = False}
