@@ -426,7 +426,7 @@ Public Class clsPriroro
         ' assignment throws.
         With GlobalSettings.Rows(0)
             Me.PartnerID = .Item("partnerid")
-            ' "(" and ")" are the defaults only when a saved file lacks the value.
+            ' "(" and ")" are also the defaults when a saved file lacks the value.
             If DBNull.Value.Equals(.Item("leadins")) Then
                 Me.LeadIns = "("
             Else
