@@ -17,4 +17,14 @@ browser=$(mktemp -d)/browser-stand-in
 mkdir -p "$browser/http:/registration.example"
 ln -s "$(pwd)/stubs/browser/open-url" "$browser/http:/registration.example/CompanyRegistration.aspx?PartnerID=${partner:-1}"
 export PATH="$browser:$PATH"
+
+# Starts the stand-in deposit server on port 8731 with its data in $1 and its output in $2, and
+# waits until it answers; the server stops when the calling script ends.
+server_answers() { (exec 3<>/dev/tcp/127.0.0.1/8731) 2>/dev/null; }
+start_server() {
+    mono stubs/server/bin/Debug/net48/DepositServer.exe 8731 "$1" > "$2" 2>&1 &
+    server=$!
+    trap 'kill $server 2>/dev/null' EXIT
+    for i in $(seq 50); do server_answers && break; sleep 0.2; done
+}
 return 0

@@ -6,12 +6,7 @@
 set -u
 cd "$(dirname "$0")"
 . ./setup.sh || exit 1
-if ! (exec 3<>/dev/tcp/127.0.0.1/8731) 2>/dev/null; then
-    mono stubs/server/bin/Debug/net48/DepositServer.exe 8731 "${DEPOSIT_DATA:-$(pwd)/stubs/server/data}" &
-    server=$!
-    trap 'kill $server 2>/dev/null' EXIT
-    for i in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/8731) 2>/dev/null && break; sleep 0.2; done
-fi
+server_answers || start_server "${DEPOSIT_DATA:-$(pwd)/stubs/server/data}" /dev/stderr
 cd src/bin/Debug/net48
 if [ -n "${DISPLAY:-}" ]; then
     mono BraleRo.exe

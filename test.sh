@@ -7,10 +7,7 @@ cd "$(dirname "$0")"
 
 work=$(mktemp -d)
 export XDG_DATA_HOME="$work/xdg" DEPOSIT_DATA="$work/deposit"
-mono stubs/server/bin/Debug/net48/DepositServer.exe 8731 "$DEPOSIT_DATA" > "$work/server.log" 2>&1 &
-server=$!
-trap 'kill $server 2>/dev/null' EXIT
-for i in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/8731) 2>/dev/null && break; sleep 0.2; done
+start_server "$DEPOSIT_DATA" "$work/server.log"
 kill -0 $server 2>/dev/null || { cat "$work/server.log"; echo "the stand-in server did not start (is port 8731 taken?)"; exit 1; }
 
 xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" dotnet test tests/BraleRo.Tests.vbproj --no-build \

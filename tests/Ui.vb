@@ -13,16 +13,14 @@ Public Module Ui
         Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "PRIRORO", Name)
     End Function
 
-    ''' <summary>Starts a test from no saved settings, with a fresh clsPriroro as frmSplash makes it.</summary>
+    ''' <summary>Starts a test from no saved settings, with the fresh clsPriroro frmSplash makes.</summary>
     Public Function FreshStart() As BraleRo.clsPriroro
         For Each f As String In {"BraleRo.settings", "BraleRo.config"}
             If File.Exists(SettingsFile(f)) Then File.Delete(SettingsFile(f))
         Next
-        BraleRo.clsGlobals.PRIRORO = New BraleRo.clsPriroro
-        BraleRo.clsGlobals.PRIRORO.LoadSettings()
-        BraleRo.clsGlobals.PRIRORO.LoadCompanies()
-        BraleRo.clsGlobals.PRIRORO.GetDocTypes()
-        BraleRo.clsGlobals.SplashDone = True
+        Using Splash As New BraleRo.frmSplash
+            Splash.Show()
+        End Using
         BraleRo.clsGlobals.ChangingCompany = False
         BraleRo.clsGlobals.MainForm = Nothing
         Return BraleRo.clsGlobals.PRIRORO

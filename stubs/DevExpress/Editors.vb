@@ -238,7 +238,6 @@ Namespace DevExpress.XtraEditors
 
     Public Class SimpleButton
         Inherits Button
-        Private mToolTipController As ToolTipController
         Private mImageLocation As ImageLocation
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property ToolTip As String = ""
@@ -264,19 +263,12 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Public Property ToolTipController As ToolTipController
-            Get
-                Return mToolTipController
-            End Get
-            Set(ByVal value As ToolTipController)
-                mToolTipController = value
-            End Set
-        End Property
 
         Protected Overrides Sub OnCreateControl()
             MyBase.OnCreateControl()
             If Appearance.Font IsNot Nothing Then Font = Appearance.Font
-            If mToolTipController IsNot Nothing AndAlso ToolTip <> "" Then
-                mToolTipController.Attach(Me, New ToolTipControlInfo(Me, ToolTip, ToolTipTitle))
+            If ToolTipController IsNot Nothing AndAlso ToolTip <> "" Then
+                ToolTipController.Attach(Me, New ToolTipControlInfo(Me, ToolTip, ToolTipTitle))
             End If
         End Sub
     End Class

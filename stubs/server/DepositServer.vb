@@ -99,7 +99,6 @@ Module DepositServer
             Data.AcceptChanges()
         End If
 
-        Dim Text As New StringBuilder
         Dim Settings As New XmlWriterSettings With {.Encoding = New UTF8Encoding(False), .OmitXmlDeclaration = False}
         Using ms As New MemoryStream
             Using w As XmlWriter = XmlWriter.Create(ms, Settings)
@@ -199,9 +198,14 @@ Module DepositServer
         Return t
     End Function
 
+    Function HasUser(ByVal CompanyRef As String, ByVal UserRef As String) As Boolean
+        Return Data.Tables("users").Rows.Cast(Of DataRow).Any(
+            Function(r) r("companyref") = CompanyRef AndAlso String.Equals(r("userref"), UserRef, StringComparison.OrdinalIgnoreCase))
+    End Function
+
     Function CreateUser(ByVal CompanyRef As String, ByVal UserRef As String) As DataSet
         If UserRef = "" Then Return Status("err", "No User Reference given")
-        If Users(CompanyRef).Rows.Cast(Of DataRow).Any(Function(r) String.Equals(r("userref"), UserRef, StringComparison.OrdinalIgnoreCase)) Then
+        If HasUser(CompanyRef, UserRef) Then
             Return Status("err", "User " & UserRef & " already exists")
         End If
         Dim Pin As String = Pins.Next(1000, 10000).ToString()
@@ -214,7 +218,7 @@ Module DepositServer
     End Function
 
     Function CreateDocument(ByVal CompanyRef As String, ByVal UserRef As String, ByVal DocType As String, ByVal DocName As String) As DataSet
-        If Not Users(CompanyRef).Rows.Cast(Of DataRow).Any(Function(r) String.Equals(r("userref"), UserRef, StringComparison.OrdinalIgnoreCase)) Then
+        If Not HasUser(CompanyRef, UserRef) Then
             Return Status("err", "Unknown User " & UserRef)
         End If
         If Not Data.Tables("doctypes").Rows.Cast(Of DataRow).Any(Function(r) r("doctyperef") = DocType) Then
