@@ -63,7 +63,7 @@ Public Class clsPriroro
             Dim Row As DataRow = Files.NewRow
             Row("fullpath") = fName
             Row("filename") = IO.Path.GetFileName(fName)
-            User = GetUser(fName)
+            User = GetUser(IO.Path.GetFileName(fName))
             Row("user") = User
             Row("newuser") = 0
             ' A file with no bracketed reference is flagged as not to be uploaded.
@@ -114,8 +114,7 @@ Public Class clsPriroro
         Dim tryE As String = Me.LeadOuts
 
         ' LeadOuts is tried in order, and the first character present wins, even if another one
-        ' occurs further right. The full path is passed here, so a match in a folder name also
-        ' counts.
+        ' occurs further right. Only the file name is passed here, so a folder name never counts.
         For Each c As Char In tryE
             pos2 = Filename.LastIndexOf(c)
             If pos2 > -1 Then Exit For
@@ -188,7 +187,7 @@ Public Class clsPriroro
 
     ''' <summary>
     ''' The overall bar counts every file with status 1 or 2. For each file, the user is created
-    ''' first, then the file is uploaded, then deleted.
+    ''' first, then the file is uploaded, then deleted once the server has taken all of it.
     ''' </summary>
     Public Function UploadFiles(ByVal DocType As String, ByVal progFile As DevExpress.XtraEditors.ProgressBarControl, _
                                 ByVal lblFile As DevExpress.XtraEditors.LabelControl, _
@@ -209,7 +208,8 @@ Public Class clsPriroro
             End If
             If r("status") > 0 Then
                 lblFile.Text = "Uploading " & r("fullpath")
-                UploadFile(r("fullpath"), r("user"), DocType, progFile)
+                ' A file the server refused stops the run, after UploadFile has shown the server's message.
+                If Not UploadFile(r("fullpath"), r("user"), DocType, progFile) AndAlso Not CancelUpload Then Return False
                 ' A cancel during this file's chunks leaves the file on disk.
                 If Not CancelUpload Then My.Computer.FileSystem.DeleteFile(r("fullpath"))
             End If
@@ -245,6 +245,13 @@ Public Class clsPriroro
         Dim reader As New BinaryReader(fStream)
 
         Ret = New clsReturn(Me.Priroro.CreateDocument(Me.CompanyRef, Me.CompanyPassword, UserRef, DocType, FullPath))
+        If Not Ret.Success Then
+            MsgBox(Ret.ErrMsG)
+            reader.Close()
+            fStream.Close()
+            fStream.Dispose()
+            Return False
+        End If
 
         ' Row 0 of table 1 carries the new document's id, which is passed with every chunk.
         Dim DocID As Integer = Ret.DS.Tables(1).Rows(0)("docid")
@@ -262,8 +269,10 @@ Public Class clsPriroro
             Progbar.EditValue += CHUNKSIZE
             Application.DoEvents()
             Application.DoEvents()
-            ' Returning here skips the last partial chunk and FinishDocument.
-            If CancelUpload Then
+            ' A cancel or a refused chunk returns here, skipping the last partial chunk and
+            ' FinishDocument.
+            If CancelUpload OrElse Not Ret.Success Then
+                If Not Ret.Success Then MsgBox(Ret.ErrMsG)
                 reader.Close()
                 fStream.Close()
                 fStream.Dispose()
@@ -278,7 +287,8 @@ Public Class clsPriroro
             Ret = New clsReturn(Me.Priroro.SaveDocChunk(Me.CompanyRef, Me.CompanyPassword, UserRef, DocType, FullPath, CStr(DocID), b))
         End If
 
-        Ret = New clsReturn(Me.Priroro.FinishDocument(Me.CompanyRef, Me.CompanyPassword, UserRef, CStr(DocID)))
+        ' A refused last chunk skips FinishDocument.
+        If Ret.Success Then Ret = New clsReturn(Me.Priroro.FinishDocument(Me.CompanyRef, Me.CompanyPassword, UserRef, CStr(DocID)))
 
         reader.Close()
         fStream.Close()
@@ -288,7 +298,8 @@ Public Class clsPriroro
         ' Reset so the next file's bar starts empty.
         Progbar.EditValue = 0
 
-        Return True
+        If Not Ret.Success Then MsgBox(Ret.ErrMsG)
+        Return Ret.Success
     End Function
 
     ''' <summary>

@@ -52,6 +52,8 @@ Public Class frmCompanies
         form.NewComp = NewComp
         Me.Hide()
         form.ShowDialog()
+        ' Only the dialog's fields are read below, so its window is released here.
+        form.Dispose()
         Me.Show()
         ' An empty CompRef means the dialog was cancelled, and nothing is saved.
         If form.CompRef = "" Then Exit Sub

@@ -84,6 +84,9 @@ Public Class frmMain
             Exit Sub
         End If
 
+        ' Only a listed folder is uploaded; with no folder shown the file list is empty or stale.
+        If Me.gridFiles.DataSource Is Nothing Then Exit Sub
+
         ' check that there are no un-matched users in the list of files
         If clsGlobals.PRIRORO.AllUsersValid() = False Then
             If MsgBox("Some Files have no User Specified." + vbCrLf +

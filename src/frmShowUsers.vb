@@ -38,8 +38,9 @@ Public Class frmShowUsers
         SB.AppendLine(s)
         For Each Row In PRIRORO.Users.Rows
             ' Rows come out in the table's own order, not the grid's newest-first sort. Only the
-            ' date is unquoted, and it is always written as day/month/year whatever the locale.
-            s = """" & Row("userref") & """,""" & Row("userpass") & """," & Format(Row("usercreatedate"), "dd/MM/yyyy")
+            ' date is unquoted, and it is always written as day/month/year whatever the locale. A
+            ' quote inside a quoted value is doubled.
+            s = """" & Row("userref").ToString.Replace("""", """""") & """,""" & Row("userpass").ToString.Replace("""", """""") & """," & Format(Row("usercreatedate"), "dd/MM/yyyy")
             SB.AppendLine(s)
         Next
         ' Overwrites any existing file.

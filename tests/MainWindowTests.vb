@@ -11,7 +11,8 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub FileListReadsTheUserBetweenTheMarkersAndItsStatus()
-        Dim Folder As String = NewFolder()
+        ' Markers in the folder's own name give no file a user.
+        Dim Folder As String = Directory.CreateDirectory(Path.Combine(NewFolder(), "Scans (ZZ99)")).FullName
         Dim NewRef As String = UniqueRef()
         For Each n As String In {"Smith (AB12) scan.pdf", "Jones (" & NewRef & ").pdf", "nouser.pdf", "Open (AB12.pdf",
                                  "AB12) closed.pdf", "Empty () x.pdf", "Two (AB12) and (CD34).pdf"}
@@ -95,19 +96,33 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub UploadStopsWithoutATypeOrWhenAWarningIsCancelled()
+    Public Sub UploadStopsWithoutATypeOrWhenAWarningIsCancelledOrTheServerRefuses()
         Dim Folder As String = NewFolder()
         File.WriteAllText(Path.Combine(Folder, "noref.pdf"), "x")
         File.WriteAllText(Path.Combine(Folder, "New (" & UniqueRef() & ").pdf"), "x")
         Dim m As frmMain = OpenMain("ACME01", "acme-pass", "Acme Scanning Ltd", Folder)
-        Using r As New Robot(Robot.Answer("OK"), Robot.Answer("Cancel"), Robot.Answer("OK"), Robot.Answer("Cancel"))
+        Using r As New Robot(Robot.Answer("OK"), Robot.Answer("Cancel"), Robot.Answer("OK"), Robot.Answer("Cancel"),
+                             Robot.Answer("OK"), Robot.Answer("OK"), Robot.Answer("OK"))
             m.cmdUpload.PerformClick()
             m.luDocType.EditValue = "INV"
             m.cmdUpload.PerformClick()
             m.cmdUpload.PerformClick()
-            Assert.Equal(4, r.Messages.Count)
+            ' A saved type the server no longer takes: the server's refusal is shown and the file kept.
+            m.luDocType.EditValue = "OLD"
+            m.cmdUpload.PerformClick()
+            Assert.Equal(7, r.Messages.Count)
             Assert.Equal("Please Select a DocType", r.Messages(0))
             Assert.StartsWith("New Users", r.Messages(3))
+            Assert.Equal("Unknown Document Type OLD", r.Messages(6))
+        End Using
+        Assert.Equal(2, Directory.GetFiles(Folder).Length)
+
+        ' A folder that lists nothing sends nothing, not the files of the folder shown before.
+        m.luDocType.EditValue = "INV"
+        m.txtFolder.EditValue = Path.Combine(Folder, "missing")
+        Using r As New Robot(Robot.Answer("OK"), Robot.Answer("OK"), Robot.Answer("OK"))
+            m.cmdUpload.PerformClick()
+            Assert.Empty(r.Messages)
         End Using
         Assert.Equal(2, Directory.GetFiles(Folder).Length)
         m.Close()
