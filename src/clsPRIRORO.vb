@@ -63,7 +63,7 @@ Public Class clsPriroro
             Dim Row As DataRow = Files.NewRow
             Row("fullpath") = fName
             Row("filename") = IO.Path.GetFileName(fName)
-            User = GetUser(IO.Path.GetFileName(fName))
+            User = GetUser(Row("filename"))
             Row("user") = User
             Row("newuser") = 0
             ' A file with no bracketed reference is flagged as not to be uploaded.
