@@ -144,7 +144,7 @@ Public Class clsPriroro
 
         Ret = New clsReturn(Me.Priroro.GetUsers(Me.CompanyRef, Me.CompanyPassword))
         If Not Ret.Success Then
-            MsgBox(Ret.ErrMsG)
+            MsgBox(Ret.ErrMsg)
             Return False
         End If
         Users = Ret.DS.Tables(1)
@@ -246,7 +246,7 @@ Public Class clsPriroro
 
         Ret = New clsReturn(Me.Priroro.CreateDocument(Me.CompanyRef, Me.CompanyPassword, UserRef, DocType, FullPath))
         If Not Ret.Success Then
-            MsgBox(Ret.ErrMsG)
+            MsgBox(Ret.ErrMsg)
             reader.Close()
             fStream.Close()
             fStream.Dispose()
@@ -272,7 +272,7 @@ Public Class clsPriroro
             ' A cancel or a refused chunk returns here, skipping the last partial chunk and
             ' FinishDocument.
             If CancelUpload OrElse Not Ret.Success Then
-                If Not Ret.Success Then MsgBox(Ret.ErrMsG)
+                If Not Ret.Success Then MsgBox(Ret.ErrMsg)
                 reader.Close()
                 fStream.Close()
                 fStream.Dispose()
@@ -298,7 +298,7 @@ Public Class clsPriroro
         ' Reset so the next file's bar starts empty.
         Progbar.EditValue = 0
 
-        If Not Ret.Success Then MsgBox(Ret.ErrMsG)
+        If Not Ret.Success Then MsgBox(Ret.ErrMsg)
         Return Ret.Success
     End Function
 
@@ -327,7 +327,7 @@ Public Class clsPriroro
         Dim Ret As clsReturn
         Ret = New clsReturn(Me.Priroro.GetCompanyDetails(CompanyRef, CompanyPassword))
         If Not Ret.Success Then
-            MsgBox(Ret.ErrMsG, MsgBoxStyle.Exclamation, "Error")
+            MsgBox(Ret.ErrMsg, MsgBoxStyle.Exclamation, "Error")
             Return Nothing
         End If
         Return Ret.DS.Tables(1)
@@ -342,7 +342,7 @@ Public Class clsPriroro
         Dim Ret As clsReturn
         Ret = New clsReturn(Me.Priroro.CompanyGetLastDocsUploaded(Me.CompanyRef, Me.CompanyPassword, 500))
         If Not Ret.Success Then
-            MsgBox(Ret.ErrMsG, MsgBoxStyle.Exclamation, "Error Retrieving Last Uploads")
+            MsgBox(Ret.ErrMsg, MsgBoxStyle.Exclamation, "Error Retrieving Last Uploads")
             Return
         End If
         user = Ret.DS.Tables(2)
@@ -474,7 +474,7 @@ Public Class clsPriroro
         rndVal = r.Next(1000) * 17
         Dim RetMaster As New clsReturn(Me.PriroroMaster.GetDocTypeList(CStr(rndVal)))
         If Not RetMaster.Success Then
-            MsgBox(RetMaster.ErrMsG)
+            MsgBox(RetMaster.ErrMsg)
             Return
         End If
         DocTypeList = RetMaster.DS.Tables(1)

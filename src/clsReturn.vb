@@ -8,7 +8,7 @@ Public Class clsReturn
     'Return object for passing back quick answers
 
     Public Success As Boolean
-    Public ErrMsG As String
+    Public ErrMsg As String
     Public DS As DataSet
     Public Sub New(ByVal DS As DataSet)
         Me.DS = DS
@@ -23,7 +23,7 @@ Public Class clsReturn
         DS.Tables(0).TableName = "Status"
         DS.AcceptChanges()
         ' A null errmsg would throw on this String assignment.
-        Me.ErrMsG = DS.Tables(0).Rows(0)("errmsg")
+        Me.ErrMsg = DS.Tables(0).Rows(0)("errmsg")
     End Sub
 
     Public Sub New(ByVal RetVal As String, ByVal ErrMsg As String)
@@ -33,7 +33,7 @@ Public Class clsReturn
         Else
             Me.Success = False
         End If
-        Me.ErrMsG = ErrMsg
+        Me.ErrMsg = ErrMsg
     End Sub
 
     ''' <summary>
