@@ -338,26 +338,26 @@ Public Class clsPriroro
     ''' two-digit day, short month name and two-digit year.
     ''' </summary>
     Public Sub GetCompanyLastUploads()
-        Dim user As DataTable
+        Dim Summary As DataTable
         Dim Ret As clsReturn
         Ret = New clsReturn(Me.Priroro.CompanyGetLastDocsUploaded(Me.CompanyRef, Me.CompanyPassword, 500))
         If Not Ret.Success Then
             MsgBox(Ret.ErrMsg, MsgBoxStyle.Exclamation, "Error Retrieving Last Uploads")
             Return
         End If
-        user = Ret.DS.Tables(2)
-        If user.Rows(0)("doccount") = 0 Then
+        Summary = Ret.DS.Tables(2)
+        If Summary.Rows(0)("doccount") = 0 Then
             Me.LastDocs = Nothing
             Me.LastUploadString = "No Documents Uploaded"
             Return
         End If
         Me.LastDocs = Ret.DS.Tables(1)
-        If user.Rows(0)("doccount") = 1 Then
-            Me.LastUploadString = "1 document uploaded on " & Format((user.Rows(0)("lastdate")), "ddMMMyy")
+        If Summary.Rows(0)("doccount") = 1 Then
+            Me.LastUploadString = "1 document uploaded on " & Format(Summary.Rows(0)("lastdate"), "ddMMMyy")
             Return
         End If
-        Me.LastUploadString = user.Rows(0)("doccount") & " documents uploaded on " & _
-                                    Format((user.Rows(0)("lastdate")), "ddMMMyy")
+        Me.LastUploadString = Summary.Rows(0)("doccount") & " documents uploaded on " & _
+                                    Format(Summary.Rows(0)("lastdate"), "ddMMMyy")
     End Sub
 
     Public Sub LoadCompanies()
@@ -459,7 +459,7 @@ Public Class clsPriroro
         Dim FullPath, LDocPath As String
         Dim BasePath As String
         BasePath = System.Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
-        LDocPath = IO.Path.Combine((BasePath), "PRIRORO")
+        LDocPath = IO.Path.Combine(BasePath, "PRIRORO")
         If Not IO.Directory.Exists(LDocPath) Then IO.Directory.CreateDirectory(LDocPath)
         FullPath = IO.Path.Combine(LDocPath, FileName)
         Return FullPath
