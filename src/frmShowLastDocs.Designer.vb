@@ -27,21 +27,21 @@ Partial Class frmShowLastDocs
         Me.lblCompName = New DevExpress.XtraEditors.LabelControl
         Me.pbHeader = New System.Windows.Forms.PictureBox
         Me.LabelControl3 = New DevExpress.XtraEditors.LabelControl
-        Me.gridUsers = New DevExpress.XtraGrid.GridControl
-        Me.gvFiles = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.gridDocs = New DevExpress.XtraGrid.GridControl
+        Me.gvDocs = New DevExpress.XtraGrid.Views.Grid.GridView
         Me.GridColumn1 = New DevExpress.XtraGrid.Columns.GridColumn
         Me.GridColumn2 = New DevExpress.XtraGrid.Columns.GridColumn
         Me.GridColumn3 = New DevExpress.XtraGrid.Columns.GridColumn
         Me.RepositoryItemCheckEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
         Me.PanelControl2 = New DevExpress.XtraEditors.PanelControl
         Me.cmdCancel = New DevExpress.XtraEditors.SimpleButton
-        Me.SimpleButton1 = New DevExpress.XtraEditors.SimpleButton
+        Me.cmdPrint = New DevExpress.XtraEditors.SimpleButton
         Me.fdSaveCSV = New System.Windows.Forms.SaveFileDialog
         CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelControl1.SuspendLayout()
         CType(Me.pbHeader, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.gridUsers, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.gvFiles, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.gridDocs, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.gvDocs, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.RepositoryItemCheckEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PanelControl2, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelControl2.SuspendLayout()
@@ -109,102 +109,102 @@ Partial Class frmShowLastDocs
         Me.LabelControl3.TabIndex = 29
         Me.LabelControl3.Text = "Last Documents"
         '
-        'gridUsers
+        'gridDocs
         '
-        Me.gridUsers.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.gridDocs.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.gridUsers.EmbeddedNavigator.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
-        Me.gridUsers.Location = New System.Drawing.Point(8, 6)
-        Me.gridUsers.MainView = Me.gvFiles
-        Me.gridUsers.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
-        Me.gridUsers.Name = "gridUsers"
-        Me.gridUsers.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemCheckEdit1})
-        Me.gridUsers.Size = New System.Drawing.Size(854, 430)
-        Me.gridUsers.TabIndex = 30
-        Me.gridUsers.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.gvFiles})
+        Me.gridDocs.EmbeddedNavigator.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.gridDocs.Location = New System.Drawing.Point(8, 6)
+        Me.gridDocs.MainView = Me.gvDocs
+        Me.gridDocs.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.gridDocs.Name = "gridDocs"
+        Me.gridDocs.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemCheckEdit1})
+        Me.gridDocs.Size = New System.Drawing.Size(854, 430)
+        Me.gridDocs.TabIndex = 30
+        Me.gridDocs.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.gvDocs})
         '
-        'gvFiles
+        'gvDocs
         '
-        Me.gvFiles.Appearance.ColumnFilterButton.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.ColumnFilterButton.Options.UseFont = True
-        Me.gvFiles.Appearance.ColumnFilterButtonActive.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.ColumnFilterButtonActive.Options.UseFont = True
-        Me.gvFiles.Appearance.CustomizationFormHint.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.CustomizationFormHint.Options.UseFont = True
-        Me.gvFiles.Appearance.DetailTip.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.DetailTip.Options.UseFont = True
-        Me.gvFiles.Appearance.Empty.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.Empty.Options.UseFont = True
-        Me.gvFiles.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.EvenRow.Options.UseFont = True
-        Me.gvFiles.Appearance.FilterCloseButton.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.FilterCloseButton.Options.UseFont = True
-        Me.gvFiles.Appearance.FilterPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.FilterPanel.Options.UseFont = True
-        Me.gvFiles.Appearance.FixedLine.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.FixedLine.Options.UseFont = True
-        Me.gvFiles.Appearance.FocusedCell.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.FocusedCell.Options.UseFont = True
-        Me.gvFiles.Appearance.FocusedRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.FocusedRow.Options.UseFont = True
-        Me.gvFiles.Appearance.FooterPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.FooterPanel.Options.UseFont = True
-        Me.gvFiles.Appearance.GroupButton.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.GroupButton.Options.UseFont = True
-        Me.gvFiles.Appearance.GroupFooter.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.GroupFooter.Options.UseFont = True
-        Me.gvFiles.Appearance.GroupPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.GroupPanel.Options.UseFont = True
-        Me.gvFiles.Appearance.GroupRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.GroupRow.Options.UseFont = True
-        Me.gvFiles.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.HeaderPanel.Options.UseFont = True
-        Me.gvFiles.Appearance.HideSelectionRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.HideSelectionRow.Options.UseFont = True
-        Me.gvFiles.Appearance.HorzLine.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.HorzLine.Options.UseFont = True
-        Me.gvFiles.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.OddRow.Options.UseFont = True
-        Me.gvFiles.Appearance.Preview.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.Preview.Options.UseFont = True
-        Me.gvFiles.Appearance.Row.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.Row.Options.UseFont = True
-        Me.gvFiles.Appearance.RowSeparator.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.RowSeparator.Options.UseFont = True
-        Me.gvFiles.Appearance.SelectedRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.SelectedRow.Options.UseFont = True
-        Me.gvFiles.Appearance.TopNewRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.TopNewRow.Options.UseFont = True
-        Me.gvFiles.Appearance.VertLine.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.VertLine.Options.UseFont = True
-        Me.gvFiles.Appearance.ViewCaption.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.ViewCaption.Options.UseFont = True
-        Me.gvFiles.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn1, Me.GridColumn2, Me.GridColumn3})
-        Me.gvFiles.GridControl = Me.gridUsers
-        Me.gvFiles.Name = "gvFiles"
-        Me.gvFiles.OptionsBehavior.AllowAddRows = DevExpress.Utils.DefaultBoolean.[False]
-        Me.gvFiles.OptionsBehavior.AllowDeleteRows = DevExpress.Utils.DefaultBoolean.[False]
-        Me.gvFiles.OptionsBehavior.Editable = False
-        Me.gvFiles.OptionsBehavior.ReadOnly = True
-        Me.gvFiles.OptionsCustomization.AllowColumnMoving = False
-        Me.gvFiles.OptionsCustomization.AllowColumnResizing = False
-        Me.gvFiles.OptionsCustomization.AllowFilter = False
-        Me.gvFiles.OptionsCustomization.AllowGroup = False
-        Me.gvFiles.OptionsCustomization.AllowQuickHideColumns = False
-        Me.gvFiles.OptionsMenu.EnableColumnMenu = False
-        Me.gvFiles.OptionsMenu.EnableFooterMenu = False
-        Me.gvFiles.OptionsMenu.EnableGroupPanelMenu = False
-        Me.gvFiles.OptionsMenu.ShowAutoFilterRowItem = False
-        Me.gvFiles.OptionsMenu.ShowDateTimeGroupIntervalItems = False
-        Me.gvFiles.OptionsMenu.ShowGroupSortSummaryItems = False
-        Me.gvFiles.OptionsView.EnableAppearanceEvenRow = True
-        Me.gvFiles.OptionsView.EnableAppearanceOddRow = True
-        Me.gvFiles.OptionsView.ShowFilterPanelMode = DevExpress.XtraGrid.Views.Base.ShowFilterPanelMode.Never
-        Me.gvFiles.OptionsView.ShowGroupPanel = False
-        Me.gvFiles.OptionsView.ShowIndicator = False
-        Me.gvFiles.RowHeight = 30
-        Me.gvFiles.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.GridColumn1, DevExpress.Data.ColumnSortOrder.Descending)})
+        Me.gvDocs.Appearance.ColumnFilterButton.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.ColumnFilterButton.Options.UseFont = True
+        Me.gvDocs.Appearance.ColumnFilterButtonActive.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.ColumnFilterButtonActive.Options.UseFont = True
+        Me.gvDocs.Appearance.CustomizationFormHint.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.CustomizationFormHint.Options.UseFont = True
+        Me.gvDocs.Appearance.DetailTip.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.DetailTip.Options.UseFont = True
+        Me.gvDocs.Appearance.Empty.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.Empty.Options.UseFont = True
+        Me.gvDocs.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.EvenRow.Options.UseFont = True
+        Me.gvDocs.Appearance.FilterCloseButton.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.FilterCloseButton.Options.UseFont = True
+        Me.gvDocs.Appearance.FilterPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.FilterPanel.Options.UseFont = True
+        Me.gvDocs.Appearance.FixedLine.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.FixedLine.Options.UseFont = True
+        Me.gvDocs.Appearance.FocusedCell.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.FocusedCell.Options.UseFont = True
+        Me.gvDocs.Appearance.FocusedRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.FocusedRow.Options.UseFont = True
+        Me.gvDocs.Appearance.FooterPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.FooterPanel.Options.UseFont = True
+        Me.gvDocs.Appearance.GroupButton.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.GroupButton.Options.UseFont = True
+        Me.gvDocs.Appearance.GroupFooter.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.GroupFooter.Options.UseFont = True
+        Me.gvDocs.Appearance.GroupPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.GroupPanel.Options.UseFont = True
+        Me.gvDocs.Appearance.GroupRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.GroupRow.Options.UseFont = True
+        Me.gvDocs.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.HeaderPanel.Options.UseFont = True
+        Me.gvDocs.Appearance.HideSelectionRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.HideSelectionRow.Options.UseFont = True
+        Me.gvDocs.Appearance.HorzLine.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.HorzLine.Options.UseFont = True
+        Me.gvDocs.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.OddRow.Options.UseFont = True
+        Me.gvDocs.Appearance.Preview.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.Preview.Options.UseFont = True
+        Me.gvDocs.Appearance.Row.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.Row.Options.UseFont = True
+        Me.gvDocs.Appearance.RowSeparator.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.RowSeparator.Options.UseFont = True
+        Me.gvDocs.Appearance.SelectedRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.SelectedRow.Options.UseFont = True
+        Me.gvDocs.Appearance.TopNewRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.TopNewRow.Options.UseFont = True
+        Me.gvDocs.Appearance.VertLine.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.VertLine.Options.UseFont = True
+        Me.gvDocs.Appearance.ViewCaption.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvDocs.Appearance.ViewCaption.Options.UseFont = True
+        Me.gvDocs.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn1, Me.GridColumn2, Me.GridColumn3})
+        Me.gvDocs.GridControl = Me.gridDocs
+        Me.gvDocs.Name = "gvDocs"
+        Me.gvDocs.OptionsBehavior.AllowAddRows = DevExpress.Utils.DefaultBoolean.[False]
+        Me.gvDocs.OptionsBehavior.AllowDeleteRows = DevExpress.Utils.DefaultBoolean.[False]
+        Me.gvDocs.OptionsBehavior.Editable = False
+        Me.gvDocs.OptionsBehavior.ReadOnly = True
+        Me.gvDocs.OptionsCustomization.AllowColumnMoving = False
+        Me.gvDocs.OptionsCustomization.AllowColumnResizing = False
+        Me.gvDocs.OptionsCustomization.AllowFilter = False
+        Me.gvDocs.OptionsCustomization.AllowGroup = False
+        Me.gvDocs.OptionsCustomization.AllowQuickHideColumns = False
+        Me.gvDocs.OptionsMenu.EnableColumnMenu = False
+        Me.gvDocs.OptionsMenu.EnableFooterMenu = False
+        Me.gvDocs.OptionsMenu.EnableGroupPanelMenu = False
+        Me.gvDocs.OptionsMenu.ShowAutoFilterRowItem = False
+        Me.gvDocs.OptionsMenu.ShowDateTimeGroupIntervalItems = False
+        Me.gvDocs.OptionsMenu.ShowGroupSortSummaryItems = False
+        Me.gvDocs.OptionsView.EnableAppearanceEvenRow = True
+        Me.gvDocs.OptionsView.EnableAppearanceOddRow = True
+        Me.gvDocs.OptionsView.ShowFilterPanelMode = DevExpress.XtraGrid.Views.Base.ShowFilterPanelMode.Never
+        Me.gvDocs.OptionsView.ShowGroupPanel = False
+        Me.gvDocs.OptionsView.ShowIndicator = False
+        Me.gvDocs.RowHeight = 30
+        Me.gvDocs.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.GridColumn1, DevExpress.Data.ColumnSortOrder.Descending)})
         '
         'GridColumn1
         '
@@ -281,7 +281,7 @@ Partial Class frmShowLastDocs
         Me.PanelControl2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.PanelControl2.Controls.Add(Me.gridUsers)
+        Me.PanelControl2.Controls.Add(Me.gridDocs)
         Me.PanelControl2.Location = New System.Drawing.Point(-2, 46)
         Me.PanelControl2.Name = "PanelControl2"
         Me.PanelControl2.Size = New System.Drawing.Size(873, 444)
@@ -303,20 +303,20 @@ Partial Class frmShowLastDocs
         Me.cmdCancel.TabIndex = 32
         Me.cmdCancel.Text = "Close"
         '
-        'SimpleButton1
+        'cmdPrint
         '
-        Me.SimpleButton1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SimpleButton1.Appearance.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SimpleButton1.Appearance.Options.UseFont = True
-        Me.SimpleButton1.Appearance.Options.UseTextOptions = True
-        Me.SimpleButton1.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
-        Me.SimpleButton1.Image = CType(resources.GetObject("SimpleButton1.Image"), System.Drawing.Image)
-        Me.SimpleButton1.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleRight
-        Me.SimpleButton1.Location = New System.Drawing.Point(578, 496)
-        Me.SimpleButton1.Name = "SimpleButton1"
-        Me.SimpleButton1.Size = New System.Drawing.Size(138, 40)
-        Me.SimpleButton1.TabIndex = 33
-        Me.SimpleButton1.Text = "Print"
+        Me.cmdPrint.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cmdPrint.Appearance.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdPrint.Appearance.Options.UseFont = True
+        Me.cmdPrint.Appearance.Options.UseTextOptions = True
+        Me.cmdPrint.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
+        Me.cmdPrint.Image = CType(resources.GetObject("cmdPrint.Image"), System.Drawing.Image)
+        Me.cmdPrint.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleRight
+        Me.cmdPrint.Location = New System.Drawing.Point(578, 496)
+        Me.cmdPrint.Name = "cmdPrint"
+        Me.cmdPrint.Size = New System.Drawing.Size(138, 40)
+        Me.cmdPrint.TabIndex = 33
+        Me.cmdPrint.Text = "Print"
         '
         'fdSaveCSV
         '
@@ -332,7 +332,7 @@ Partial Class frmShowLastDocs
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.cmdCancel
         Me.ClientSize = New System.Drawing.Size(868, 539)
-        Me.Controls.Add(Me.SimpleButton1)
+        Me.Controls.Add(Me.cmdPrint)
         Me.Controls.Add(Me.cmdCancel)
         Me.Controls.Add(Me.PanelControl1)
         Me.Controls.Add(Me.PanelControl2)
@@ -346,8 +346,8 @@ Partial Class frmShowLastDocs
         CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelControl1.ResumeLayout(False)
         CType(Me.pbHeader, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.gridUsers, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.gvFiles, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.gridDocs, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.gvDocs, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.RepositoryItemCheckEdit1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PanelControl2, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelControl2.ResumeLayout(False)
@@ -357,8 +357,8 @@ Partial Class frmShowLastDocs
     Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents pbHeader As System.Windows.Forms.PictureBox
     Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents gridUsers As DevExpress.XtraGrid.GridControl
-    Friend WithEvents gvFiles As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents gridDocs As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gvDocs As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents RepositoryItemCheckEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
@@ -366,6 +366,6 @@ Partial Class frmShowLastDocs
     Friend WithEvents GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents cmdCancel As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents lblCompName As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents SimpleButton1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdPrint As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents fdSaveCSV As System.Windows.Forms.SaveFileDialog
 End Class

@@ -6,12 +6,12 @@ Imports DevExpress.LookAndFeel
 Imports Branding
 
 Public Class frmShowLastDocs
-    Private Sub frmShowUsers_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmShowLastDocs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         pbHeader.Image = GetLogoSmall()
         Me.Icon = GetMainIcon()
         ' The rows must expose doccreated, docfilename and doclen for the designer columns to
         ' bind. Newest-first order comes from the grid's descending sort on doccreated.
-        gridUsers.DataSource = PRIRORO.LastDocs
+        gridDocs.DataSource = PRIRORO.LastDocs
         lblCompName.Text = CurrCompanyName
     End Sub
     Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
@@ -41,7 +41,7 @@ Public Class frmShowLastDocs
         ' while the document is being built.
         Wid1 = 700
         ' Specify the control whose content should be printed
-        Link.Component = gridUsers
+        Link.Component = gridDocs
 
         ' Specify paper orientation
         Link.Landscape = False
@@ -53,10 +53,10 @@ Public Class frmShowLastDocs
         Link.PaperKind = System.Drawing.Printing.PaperKind.A4
 
         ' The top margin is larger than the others to leave room for the marginal header.
-        Link.Margins.Top = "100"
-        Link.Margins.Left = "20"
-        Link.Margins.Right = "20"
-        Link.Margins.Bottom = "20"
+        Link.Margins.Top = 100
+        Link.Margins.Left = 20
+        Link.Margins.Right = 20
+        Link.Margins.Bottom = 20
 
         ' Generate the document
         Link.CreateDocument()
@@ -65,14 +65,13 @@ Public Class frmShowLastDocs
     End Sub
     Public Sub Link_CreateMarginalHeaderArea(ByVal sender As Object, _
     ByVal e As CreateAreaEventArgs)
-        Dim brickGraph As BrickGraphics = e.Graph
         Dim br As BorderSide = BorderSide.None
         Dim textBrick2, textBrick4 As PageInfoBrick
         Dim textBrick1, textBrick3 As TextBrick
 
         ' With Wid1 = 700, the date and page-number bricks are 140 wide and the company and title
         ' bricks are 490 wide. All start at x = 0, with the second row at y = 20.
-        textBrick2 = brickGraph.DrawPageInfo(PageInfo.DateTime, "", Color.Black, New RectangleF(0, 0, Wid1 * 0.2, 20), br)
+        textBrick2 = e.Graph.DrawPageInfo(PageInfo.DateTime, "", Color.Black, New RectangleF(0, 0, Wid1 * 0.2, 20), br)
         textBrick2.Font = New Font("Arial", 12)
 
         textBrick2.LineAlignment = BrickAlignment.Near
@@ -96,7 +95,7 @@ Public Class frmShowLastDocs
         textBrick3.HorzAlignment = DevExpress.Utils.HorzAlignment.Near
 
     End Sub
-    Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton1.Click
+    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         printGrid()
     End Sub
 

@@ -184,8 +184,8 @@ Public Class MainWindowTests
         Dim Row As String() = Nothing, Header As List(Of String) = Nothing
         Using r As New Robot(
                 Robot.OnForm(Of frmShowLastDocs)(Sub(f)
-                                                     Row = f.gridUsers.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.FormattedValue)).ToArray()
-                                                     ClickLater(f.SimpleButton1)
+                                                     Row = f.gridDocs.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.FormattedValue)).ToArray()
+                                                     ClickLater(f.cmdPrint)
                                                  End Sub),
                 Robot.OnForm(Of DevExpress.XtraPrinting.PrintPreviewRibbonFormEx)(Sub(f)
                                                                                      Header = f.PrintingSystem.Pages(0).Header
