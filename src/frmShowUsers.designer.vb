@@ -28,21 +28,21 @@ Partial Class frmShowUsers
         Me.pbHeader = New System.Windows.Forms.PictureBox
         Me.LabelControl3 = New DevExpress.XtraEditors.LabelControl
         Me.gridUsers = New DevExpress.XtraGrid.GridControl
-        Me.gvFiles = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.gvUsers = New DevExpress.XtraGrid.Views.Grid.GridView
         Me.GridColumn1 = New DevExpress.XtraGrid.Columns.GridColumn
         Me.GridColumn2 = New DevExpress.XtraGrid.Columns.GridColumn
         Me.GridColumn3 = New DevExpress.XtraGrid.Columns.GridColumn
         Me.RepositoryItemCheckEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
         Me.PanelControl2 = New DevExpress.XtraEditors.PanelControl
         Me.cmdCancel = New DevExpress.XtraEditors.SimpleButton
-        Me.SimpleButton1 = New DevExpress.XtraEditors.SimpleButton
-        Me.SimpleButton2 = New DevExpress.XtraEditors.SimpleButton
+        Me.cmdPrint = New DevExpress.XtraEditors.SimpleButton
+        Me.cmdExportCSV = New DevExpress.XtraEditors.SimpleButton
         Me.fdSaveCSV = New System.Windows.Forms.SaveFileDialog
         CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelControl1.SuspendLayout()
         CType(Me.pbHeader, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.gridUsers, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.gvFiles, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.gvUsers, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.RepositoryItemCheckEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PanelControl2, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PanelControl2.SuspendLayout()
@@ -117,95 +117,95 @@ Partial Class frmShowUsers
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.gridUsers.EmbeddedNavigator.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.gridUsers.Location = New System.Drawing.Point(8, 6)
-        Me.gridUsers.MainView = Me.gvFiles
+        Me.gridUsers.MainView = Me.gvUsers
         Me.gridUsers.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.gridUsers.Name = "gridUsers"
         Me.gridUsers.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemCheckEdit1})
         Me.gridUsers.Size = New System.Drawing.Size(434, 430)
         Me.gridUsers.TabIndex = 30
-        Me.gridUsers.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.gvFiles})
+        Me.gridUsers.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.gvUsers})
         '
-        'gvFiles
+        'gvUsers
         '
-        Me.gvFiles.Appearance.ColumnFilterButton.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.ColumnFilterButton.Options.UseFont = True
-        Me.gvFiles.Appearance.ColumnFilterButtonActive.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.ColumnFilterButtonActive.Options.UseFont = True
-        Me.gvFiles.Appearance.CustomizationFormHint.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.CustomizationFormHint.Options.UseFont = True
-        Me.gvFiles.Appearance.DetailTip.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.DetailTip.Options.UseFont = True
-        Me.gvFiles.Appearance.Empty.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.Empty.Options.UseFont = True
-        Me.gvFiles.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.EvenRow.Options.UseFont = True
-        Me.gvFiles.Appearance.FilterCloseButton.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.FilterCloseButton.Options.UseFont = True
-        Me.gvFiles.Appearance.FilterPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.FilterPanel.Options.UseFont = True
-        Me.gvFiles.Appearance.FixedLine.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.FixedLine.Options.UseFont = True
-        Me.gvFiles.Appearance.FocusedCell.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.FocusedCell.Options.UseFont = True
-        Me.gvFiles.Appearance.FocusedRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.FocusedRow.Options.UseFont = True
-        Me.gvFiles.Appearance.FooterPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.FooterPanel.Options.UseFont = True
-        Me.gvFiles.Appearance.GroupButton.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.GroupButton.Options.UseFont = True
-        Me.gvFiles.Appearance.GroupFooter.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.GroupFooter.Options.UseFont = True
-        Me.gvFiles.Appearance.GroupPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.GroupPanel.Options.UseFont = True
-        Me.gvFiles.Appearance.GroupRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.GroupRow.Options.UseFont = True
-        Me.gvFiles.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.HeaderPanel.Options.UseFont = True
-        Me.gvFiles.Appearance.HideSelectionRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.HideSelectionRow.Options.UseFont = True
-        Me.gvFiles.Appearance.HorzLine.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.HorzLine.Options.UseFont = True
-        Me.gvFiles.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.OddRow.Options.UseFont = True
-        Me.gvFiles.Appearance.Preview.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.Preview.Options.UseFont = True
-        Me.gvFiles.Appearance.Row.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.Row.Options.UseFont = True
-        Me.gvFiles.Appearance.RowSeparator.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.RowSeparator.Options.UseFont = True
-        Me.gvFiles.Appearance.SelectedRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.SelectedRow.Options.UseFont = True
-        Me.gvFiles.Appearance.TopNewRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.TopNewRow.Options.UseFont = True
-        Me.gvFiles.Appearance.VertLine.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.VertLine.Options.UseFont = True
-        Me.gvFiles.Appearance.ViewCaption.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.gvFiles.Appearance.ViewCaption.Options.UseFont = True
-        Me.gvFiles.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn1, Me.GridColumn2, Me.GridColumn3})
-        Me.gvFiles.GridControl = Me.gridUsers
-        Me.gvFiles.Name = "gvFiles"
-        Me.gvFiles.OptionsBehavior.AllowAddRows = DevExpress.Utils.DefaultBoolean.False
-        Me.gvFiles.OptionsBehavior.AllowDeleteRows = DevExpress.Utils.DefaultBoolean.False
-        Me.gvFiles.OptionsBehavior.Editable = False
-        Me.gvFiles.OptionsBehavior.ReadOnly = True
-        Me.gvFiles.OptionsCustomization.AllowColumnMoving = False
-        Me.gvFiles.OptionsCustomization.AllowColumnResizing = False
-        Me.gvFiles.OptionsCustomization.AllowFilter = False
-        Me.gvFiles.OptionsCustomization.AllowGroup = False
-        Me.gvFiles.OptionsCustomization.AllowQuickHideColumns = False
-        Me.gvFiles.OptionsMenu.EnableColumnMenu = False
-        Me.gvFiles.OptionsMenu.EnableFooterMenu = False
-        Me.gvFiles.OptionsMenu.EnableGroupPanelMenu = False
-        Me.gvFiles.OptionsMenu.ShowAutoFilterRowItem = False
-        Me.gvFiles.OptionsMenu.ShowDateTimeGroupIntervalItems = False
-        Me.gvFiles.OptionsMenu.ShowGroupSortSummaryItems = False
-        Me.gvFiles.OptionsView.EnableAppearanceEvenRow = True
-        Me.gvFiles.OptionsView.EnableAppearanceOddRow = True
-        Me.gvFiles.OptionsView.ShowFilterPanelMode = DevExpress.XtraGrid.Views.Base.ShowFilterPanelMode.Never
-        Me.gvFiles.OptionsView.ShowGroupPanel = False
-        Me.gvFiles.OptionsView.ShowIndicator = False
-        Me.gvFiles.RowHeight = 30
-        Me.gvFiles.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.GridColumn3, DevExpress.Data.ColumnSortOrder.Descending)})
+        Me.gvUsers.Appearance.ColumnFilterButton.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.ColumnFilterButton.Options.UseFont = True
+        Me.gvUsers.Appearance.ColumnFilterButtonActive.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.ColumnFilterButtonActive.Options.UseFont = True
+        Me.gvUsers.Appearance.CustomizationFormHint.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.CustomizationFormHint.Options.UseFont = True
+        Me.gvUsers.Appearance.DetailTip.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.DetailTip.Options.UseFont = True
+        Me.gvUsers.Appearance.Empty.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.Empty.Options.UseFont = True
+        Me.gvUsers.Appearance.EvenRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.EvenRow.Options.UseFont = True
+        Me.gvUsers.Appearance.FilterCloseButton.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.FilterCloseButton.Options.UseFont = True
+        Me.gvUsers.Appearance.FilterPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.FilterPanel.Options.UseFont = True
+        Me.gvUsers.Appearance.FixedLine.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.FixedLine.Options.UseFont = True
+        Me.gvUsers.Appearance.FocusedCell.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.FocusedCell.Options.UseFont = True
+        Me.gvUsers.Appearance.FocusedRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.FocusedRow.Options.UseFont = True
+        Me.gvUsers.Appearance.FooterPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.FooterPanel.Options.UseFont = True
+        Me.gvUsers.Appearance.GroupButton.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.GroupButton.Options.UseFont = True
+        Me.gvUsers.Appearance.GroupFooter.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.GroupFooter.Options.UseFont = True
+        Me.gvUsers.Appearance.GroupPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.GroupPanel.Options.UseFont = True
+        Me.gvUsers.Appearance.GroupRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.GroupRow.Options.UseFont = True
+        Me.gvUsers.Appearance.HeaderPanel.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.HeaderPanel.Options.UseFont = True
+        Me.gvUsers.Appearance.HideSelectionRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.HideSelectionRow.Options.UseFont = True
+        Me.gvUsers.Appearance.HorzLine.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.HorzLine.Options.UseFont = True
+        Me.gvUsers.Appearance.OddRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.OddRow.Options.UseFont = True
+        Me.gvUsers.Appearance.Preview.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.Preview.Options.UseFont = True
+        Me.gvUsers.Appearance.Row.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.Row.Options.UseFont = True
+        Me.gvUsers.Appearance.RowSeparator.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.RowSeparator.Options.UseFont = True
+        Me.gvUsers.Appearance.SelectedRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.SelectedRow.Options.UseFont = True
+        Me.gvUsers.Appearance.TopNewRow.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.TopNewRow.Options.UseFont = True
+        Me.gvUsers.Appearance.VertLine.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.VertLine.Options.UseFont = True
+        Me.gvUsers.Appearance.ViewCaption.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gvUsers.Appearance.ViewCaption.Options.UseFont = True
+        Me.gvUsers.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn1, Me.GridColumn2, Me.GridColumn3})
+        Me.gvUsers.GridControl = Me.gridUsers
+        Me.gvUsers.Name = "gvUsers"
+        Me.gvUsers.OptionsBehavior.AllowAddRows = DevExpress.Utils.DefaultBoolean.False
+        Me.gvUsers.OptionsBehavior.AllowDeleteRows = DevExpress.Utils.DefaultBoolean.False
+        Me.gvUsers.OptionsBehavior.Editable = False
+        Me.gvUsers.OptionsBehavior.ReadOnly = True
+        Me.gvUsers.OptionsCustomization.AllowColumnMoving = False
+        Me.gvUsers.OptionsCustomization.AllowColumnResizing = False
+        Me.gvUsers.OptionsCustomization.AllowFilter = False
+        Me.gvUsers.OptionsCustomization.AllowGroup = False
+        Me.gvUsers.OptionsCustomization.AllowQuickHideColumns = False
+        Me.gvUsers.OptionsMenu.EnableColumnMenu = False
+        Me.gvUsers.OptionsMenu.EnableFooterMenu = False
+        Me.gvUsers.OptionsMenu.EnableGroupPanelMenu = False
+        Me.gvUsers.OptionsMenu.ShowAutoFilterRowItem = False
+        Me.gvUsers.OptionsMenu.ShowDateTimeGroupIntervalItems = False
+        Me.gvUsers.OptionsMenu.ShowGroupSortSummaryItems = False
+        Me.gvUsers.OptionsView.EnableAppearanceEvenRow = True
+        Me.gvUsers.OptionsView.EnableAppearanceOddRow = True
+        Me.gvUsers.OptionsView.ShowFilterPanelMode = DevExpress.XtraGrid.Views.Base.ShowFilterPanelMode.Never
+        Me.gvUsers.OptionsView.ShowGroupPanel = False
+        Me.gvUsers.OptionsView.ShowIndicator = False
+        Me.gvUsers.RowHeight = 30
+        Me.gvUsers.SortInfo.AddRange(New DevExpress.XtraGrid.Columns.GridColumnSortInfo() {New DevExpress.XtraGrid.Columns.GridColumnSortInfo(Me.GridColumn3, DevExpress.Data.ColumnSortOrder.Descending)})
         '
         'GridColumn1
         '
@@ -300,35 +300,35 @@ Partial Class frmShowUsers
         Me.cmdCancel.TabIndex = 32
         Me.cmdCancel.Text = "Close"
         '
-        'SimpleButton1
+        'cmdPrint
         '
-        Me.SimpleButton1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SimpleButton1.Appearance.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SimpleButton1.Appearance.Options.UseFont = True
-        Me.SimpleButton1.Appearance.Options.UseTextOptions = True
-        Me.SimpleButton1.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
-        Me.SimpleButton1.Image = CType(resources.GetObject("SimpleButton1.Image"), System.Drawing.Image)
-        Me.SimpleButton1.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleRight
-        Me.SimpleButton1.Location = New System.Drawing.Point(6, 496)
-        Me.SimpleButton1.Name = "SimpleButton1"
-        Me.SimpleButton1.Size = New System.Drawing.Size(138, 40)
-        Me.SimpleButton1.TabIndex = 33
-        Me.SimpleButton1.Text = "Print"
+        Me.cmdPrint.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cmdPrint.Appearance.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdPrint.Appearance.Options.UseFont = True
+        Me.cmdPrint.Appearance.Options.UseTextOptions = True
+        Me.cmdPrint.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
+        Me.cmdPrint.Image = CType(resources.GetObject("cmdPrint.Image"), System.Drawing.Image)
+        Me.cmdPrint.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleRight
+        Me.cmdPrint.Location = New System.Drawing.Point(6, 496)
+        Me.cmdPrint.Name = "cmdPrint"
+        Me.cmdPrint.Size = New System.Drawing.Size(138, 40)
+        Me.cmdPrint.TabIndex = 33
+        Me.cmdPrint.Text = "Print"
         '
-        'SimpleButton2
+        'cmdExportCSV
         '
-        Me.SimpleButton2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SimpleButton2.Appearance.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SimpleButton2.Appearance.Options.UseFont = True
-        Me.SimpleButton2.Appearance.Options.UseTextOptions = True
-        Me.SimpleButton2.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
-        Me.SimpleButton2.Image = CType(resources.GetObject("SimpleButton2.Image"), System.Drawing.Image)
-        Me.SimpleButton2.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleRight
-        Me.SimpleButton2.Location = New System.Drawing.Point(155, 496)
-        Me.SimpleButton2.Name = "SimpleButton2"
-        Me.SimpleButton2.Size = New System.Drawing.Size(138, 40)
-        Me.SimpleButton2.TabIndex = 34
-        Me.SimpleButton2.Text = "Export > CSV"
+        Me.cmdExportCSV.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cmdExportCSV.Appearance.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdExportCSV.Appearance.Options.UseFont = True
+        Me.cmdExportCSV.Appearance.Options.UseTextOptions = True
+        Me.cmdExportCSV.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.Wrap
+        Me.cmdExportCSV.Image = CType(resources.GetObject("cmdExportCSV.Image"), System.Drawing.Image)
+        Me.cmdExportCSV.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleRight
+        Me.cmdExportCSV.Location = New System.Drawing.Point(155, 496)
+        Me.cmdExportCSV.Name = "cmdExportCSV"
+        Me.cmdExportCSV.Size = New System.Drawing.Size(138, 40)
+        Me.cmdExportCSV.TabIndex = 34
+        Me.cmdExportCSV.Text = "Export > CSV"
         '
         'fdSaveCSV
         '
@@ -344,8 +344,8 @@ Partial Class frmShowUsers
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.cmdCancel
         Me.ClientSize = New System.Drawing.Size(448, 539)
-        Me.Controls.Add(Me.SimpleButton2)
-        Me.Controls.Add(Me.SimpleButton1)
+        Me.Controls.Add(Me.cmdExportCSV)
+        Me.Controls.Add(Me.cmdPrint)
         Me.Controls.Add(Me.cmdCancel)
         Me.Controls.Add(Me.PanelControl1)
         Me.Controls.Add(Me.PanelControl2)
@@ -360,7 +360,7 @@ Partial Class frmShowUsers
         Me.PanelControl1.ResumeLayout(False)
         CType(Me.pbHeader, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.gridUsers, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.gvFiles, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.gvUsers, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.RepositoryItemCheckEdit1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PanelControl2, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PanelControl2.ResumeLayout(False)
@@ -371,7 +371,7 @@ Partial Class frmShowUsers
     Friend WithEvents pbHeader As System.Windows.Forms.PictureBox
     Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents gridUsers As DevExpress.XtraGrid.GridControl
-    Friend WithEvents gvFiles As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents gvUsers As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents RepositoryItemCheckEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
@@ -379,7 +379,7 @@ Partial Class frmShowUsers
     Friend WithEvents GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents cmdCancel As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents lblCompName As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents SimpleButton1 As DevExpress.XtraEditors.SimpleButton
-    Friend WithEvents SimpleButton2 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdPrint As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdExportCSV As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents fdSaveCSV As System.Windows.Forms.SaveFileDialog
 End Class

@@ -19,16 +19,12 @@ Public Class frmShowUsers
     End Sub
 
 
-    Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton2.Click
+    Private Sub cmdExportCSV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExportCSV.Click
         Dim SB As New Text.StringBuilder
-        Dim SavePath As String
 
         fdSaveCSV.FileName = "Users_" & SanitiseFilename(CurrCompanyName)
         If fdSaveCSV.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
         If fdSaveCSV.FileName = "" Then Exit Sub
-        Dim fn As String = System.IO.Path.GetFileName(fdSaveCSV.FileName)
-        fn = SanitiseFilename(fn)
-        SavePath = IO.Path.GetDirectoryName(fdSaveCSV.FileName) & fn
 
         Dim s As String
         Dim Row As DataRow
@@ -79,10 +75,10 @@ Public Class frmShowUsers
         link.Landscape = False
         H1 = "User List"
         link.PaperKind = System.Drawing.Printing.PaperKind.A4
-        link.Margins.Top = "100"
-        link.Margins.Left = "20"
-        link.Margins.Right = "20"
-        link.Margins.Bottom = "20"
+        link.Margins.Top = 100
+        link.Margins.Left = 20
+        link.Margins.Right = 20
+        link.Margins.Bottom = 20
 
 
         link.CreateDocument()
@@ -93,23 +89,23 @@ Public Class frmShowUsers
     Dim H1, H2 As String
     Dim Wid1 As Integer
     Sub Link_CreateMarginalHeaderArea(ByVal sender As Object, ByVal e As DevExpress.XtraPrinting.CreateAreaEventArgs)
-        Dim BS As DevExpress.XtraPrinting.BorderSide = 0
+        Dim BS As DevExpress.XtraPrinting.BorderSide = DevExpress.XtraPrinting.BorderSide.None
 
-        Dim logo As DevExpress.XtraPrinting.PageInfoBrick
+        Dim DateBrick As DevExpress.XtraPrinting.PageInfoBrick
         ' With Wid1 = 700, the page-info bricks are 140 wide and the text bricks 490 wide. Row 0
         ' holds the date and company name, and row 20 holds the page count and caption.
-        logo = e.Graph.DrawPageInfo(DevExpress.XtraPrinting.PageInfo.DateTime, "", Color.Black, New RectangleF(0, 0, Wid1 * 0.2, 20), BS)
-        logo.Font = New Font("Arial", 12)
-        logo.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
-        logo.Alignment = DevExpress.XtraPrinting.BrickAlignment.Far
-        logo.AutoWidth = True
+        DateBrick = e.Graph.DrawPageInfo(DevExpress.XtraPrinting.PageInfo.DateTime, "", Color.Black, New RectangleF(0, 0, Wid1 * 0.2, 20), BS)
+        DateBrick.Font = New Font("Arial", 12)
+        DateBrick.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Near
+        DateBrick.Alignment = DevExpress.XtraPrinting.BrickAlignment.Far
+        DateBrick.AutoWidth = True
 
-        Dim logo2 As DevExpress.XtraPrinting.PageInfoBrick
-        logo2 = e.Graph.DrawPageInfo(DevExpress.XtraPrinting.PageInfo.NumberOfTotal, "", Color.Black, New RectangleF(0, 20, Wid1 * 0.2, 40), BS)
-        logo2.Font = New Font("Arial", 12)
-        logo2.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Far
-        logo2.Alignment = DevExpress.XtraPrinting.BrickAlignment.Far
-        logo2.AutoWidth = True
+        Dim PageBrick As DevExpress.XtraPrinting.PageInfoBrick
+        PageBrick = e.Graph.DrawPageInfo(DevExpress.XtraPrinting.PageInfo.NumberOfTotal, "", Color.Black, New RectangleF(0, 20, Wid1 * 0.2, 40), BS)
+        PageBrick.Font = New Font("Arial", 12)
+        PageBrick.LineAlignment = DevExpress.XtraPrinting.BrickAlignment.Far
+        PageBrick.Alignment = DevExpress.XtraPrinting.BrickAlignment.Far
+        PageBrick.AutoWidth = True
 
         Dim CompName As DevExpress.XtraPrinting.TextBrick
         CompName = e.Graph.DrawString(CurrCompanyName, Color.Black, New RectangleF(0, 0, Wid1 * 0.7, 40), DevExpress.XtraPrinting.BorderSide.None)
@@ -124,7 +120,7 @@ Public Class frmShowUsers
         Cap1.HorzAlignment = DevExpress.Utils.HorzAlignment.Near
 
     End Sub
-    Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton1.Click
+    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         printGrid()
 
     End Sub

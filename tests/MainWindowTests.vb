@@ -154,11 +154,11 @@ Public Class MainWindowTests
         Dim First As String = Nothing, Header As List(Of String) = Nothing
         Using r As New Robot(
                 Robot.OnForm(Of frmShowUsers)(Sub(f)
-                                                  First = CStr(f.gvFiles.GetDataRow(0)("userref"))
-                                                  ClickLater(f.SimpleButton2)
+                                                  First = CStr(f.gvUsers.GetDataRow(0)("userref"))
+                                                  ClickLater(f.cmdExportCSV)
                                               End Sub),
                 Robot.SaveAs(Csv), Robot.Answer("OK"),
-                Robot.OnForm(Of frmShowUsers)(Sub(f) ClickLater(f.SimpleButton1)),
+                Robot.OnForm(Of frmShowUsers)(Sub(f) ClickLater(f.cmdPrint)),
                 Robot.OnForm(Of DevExpress.XtraPrinting.PrintPreviewRibbonFormEx)(Sub(f)
                                                                                      Header = f.PrintingSystem.Pages(0).Header
                                                                                      f.Close()
