@@ -52,7 +52,7 @@ Partial Class frmMain
         Me.lblDocs = New DevExpress.XtraEditors.LabelControl()
         Me.cmdSettings = New DevExpress.XtraEditors.SimpleButton()
         Me.lblCompanyName = New DevExpress.XtraEditors.LabelControl()
-        Me.SimpleButton1 = New DevExpress.XtraEditors.SimpleButton()
+        Me.cmdShowUsers = New DevExpress.XtraEditors.SimpleButton()
         Me.cmdChange = New DevExpress.XtraEditors.SimpleButton()
         Me.pbHeader = New System.Windows.Forms.PictureBox()
         Me.progAll = New DevExpress.XtraEditors.ProgressBarControl()
@@ -443,7 +443,7 @@ Partial Class frmMain
         Me.PanelControl2.Controls.Add(Me.lblDocs)
         Me.PanelControl2.Controls.Add(Me.cmdSettings)
         Me.PanelControl2.Controls.Add(Me.lblCompanyName)
-        Me.PanelControl2.Controls.Add(Me.SimpleButton1)
+        Me.PanelControl2.Controls.Add(Me.cmdShowUsers)
         Me.PanelControl2.Controls.Add(Me.cmdChange)
         Me.PanelControl2.Controls.Add(Me.pbHeader)
         Me.PanelControl2.Location = New System.Drawing.Point(-1, -1)
@@ -541,22 +541,22 @@ Partial Class frmMain
         Me.lblCompanyName.TabIndex = 32
         Me.lblCompanyName.Text = "Select Company"
         '
-        'SimpleButton1
+        'cmdShowUsers
         '
-        Me.SimpleButton1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SimpleButton1.Appearance.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SimpleButton1.Appearance.Options.UseFont = True
-        Me.SimpleButton1.Appearance.Options.UseTextOptions = True
-        Me.SimpleButton1.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
-        Me.SimpleButton1.Image = CType(resources.GetObject("SimpleButton1.Image"), System.Drawing.Image)
-        Me.SimpleButton1.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
-        Me.SimpleButton1.Location = New System.Drawing.Point(814, 4)
-        Me.SimpleButton1.Name = "SimpleButton1"
-        Me.SimpleButton1.Size = New System.Drawing.Size(40, 40)
-        Me.SimpleButton1.TabIndex = 31
-        Me.SimpleButton1.ToolTip = "Use this button to show the users for this company"
-        Me.SimpleButton1.ToolTipController = Me.ToolTipController2
-        Me.SimpleButton1.ToolTipTitle = "Show Users"
+        Me.cmdShowUsers.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cmdShowUsers.Appearance.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdShowUsers.Appearance.Options.UseFont = True
+        Me.cmdShowUsers.Appearance.Options.UseTextOptions = True
+        Me.cmdShowUsers.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.cmdShowUsers.Image = CType(resources.GetObject("cmdShowUsers.Image"), System.Drawing.Image)
+        Me.cmdShowUsers.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
+        Me.cmdShowUsers.Location = New System.Drawing.Point(814, 4)
+        Me.cmdShowUsers.Name = "cmdShowUsers"
+        Me.cmdShowUsers.Size = New System.Drawing.Size(40, 40)
+        Me.cmdShowUsers.TabIndex = 31
+        Me.cmdShowUsers.ToolTip = "Use this button to show the users for this company"
+        Me.cmdShowUsers.ToolTipController = Me.ToolTipController2
+        Me.cmdShowUsers.ToolTipTitle = "Show Users"
         '
         'cmdChange
         '
@@ -673,7 +673,7 @@ Partial Class frmMain
     Friend WithEvents pbHeader As System.Windows.Forms.PictureBox
     Friend WithEvents cmdChange As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
-    Friend WithEvents SimpleButton1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdShowUsers As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents lblCompanyName As DevExpress.XtraEditors.LabelControl
     Friend WithEvents ToolTipController1 As DevExpress.Utils.ToolTipController
     Friend WithEvents cmdSettings As DevExpress.XtraEditors.SimpleButton

@@ -167,7 +167,7 @@ Public Class frmMain
         Me.Hide()
     End Sub
 
-    Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click
+    Private Sub cmdShowUsers_Click(sender As Object, e As EventArgs) Handles cmdShowUsers.Click
         '
         ' shows users for this company
         '

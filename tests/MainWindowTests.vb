@@ -164,7 +164,7 @@ Public Class MainWindowTests
                                                                                      f.Close()
                                                                                  End Sub),
                 Robot.OnForm(Of frmShowUsers)(Sub(f) ClickLater(f.cmdCancel)))
-            m.SimpleButton1.PerformClick()
+            m.cmdShowUsers.PerformClick()
             Assert.True(r.Finished)
         End Using
         Dim Users As DataTable = clsGlobals.PRIRORO.Users
