@@ -24,14 +24,14 @@ Partial Class frmSettings
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmSettings))
         Me.PanelControl2 = New DevExpress.XtraEditors.PanelControl
-        Me.lblCompanyName = New DevExpress.XtraEditors.LabelControl
+        Me.lblTitle = New DevExpress.XtraEditors.LabelControl
         Me.pbHeader = New System.Windows.Forms.PictureBox
         Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl
         Me.LabelControl2 = New DevExpress.XtraEditors.LabelControl
         Me.txtLeadOuts = New DevExpress.XtraEditors.TextEdit
         Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl
         Me.txtLeadIns = New DevExpress.XtraEditors.TextEdit
-        Me.lblCompName = New DevExpress.XtraEditors.LabelControl
+        Me.lblPartnerID = New DevExpress.XtraEditors.LabelControl
         Me.txtPartnerID = New DevExpress.XtraEditors.TextEdit
         Me.cmdOK = New DevExpress.XtraEditors.SimpleButton
         Me.cmdCancel = New DevExpress.XtraEditors.SimpleButton
@@ -55,7 +55,7 @@ Partial Class frmSettings
         Me.PanelControl2.Appearance.BackColor2 = System.Drawing.Color.White
         Me.PanelControl2.Appearance.Options.UseBackColor = True
         Me.PanelControl2.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.UltraFlat
-        Me.PanelControl2.Controls.Add(Me.lblCompanyName)
+        Me.PanelControl2.Controls.Add(Me.lblTitle)
         Me.PanelControl2.Controls.Add(Me.pbHeader)
         Me.PanelControl2.Location = New System.Drawing.Point(0, -2)
         Me.PanelControl2.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.Flat
@@ -64,23 +64,23 @@ Partial Class frmSettings
         Me.PanelControl2.Size = New System.Drawing.Size(310, 49)
         Me.PanelControl2.TabIndex = 30
         '
-        'lblCompanyName
+        'lblTitle
         '
-        Me.lblCompanyName.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.lblTitle.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
-        Me.lblCompanyName.Appearance.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblCompanyName.Appearance.ForeColor = System.Drawing.Color.Gray
-        Me.lblCompanyName.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
-        Me.lblCompanyName.Appearance.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Center
-        Me.lblCompanyName.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
-        Me.lblCompanyName.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
-        Me.lblCompanyName.Location = New System.Drawing.Point(119, 2)
-        Me.lblCompanyName.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
-        Me.lblCompanyName.Name = "lblCompanyName"
-        Me.lblCompanyName.Size = New System.Drawing.Size(180, 45)
-        Me.lblCompanyName.TabIndex = 32
-        Me.lblCompanyName.Text = "Settings"
+        Me.lblTitle.Appearance.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblTitle.Appearance.ForeColor = System.Drawing.Color.Gray
+        Me.lblTitle.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.lblTitle.Appearance.TextOptions.VAlignment = DevExpress.Utils.VertAlignment.Center
+        Me.lblTitle.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
+        Me.lblTitle.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.lblTitle.Location = New System.Drawing.Point(119, 2)
+        Me.lblTitle.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.lblTitle.Name = "lblTitle"
+        Me.lblTitle.Size = New System.Drawing.Size(180, 45)
+        Me.lblTitle.TabIndex = 32
+        Me.lblTitle.Text = "Settings"
         '
         'pbHeader
         '
@@ -102,7 +102,7 @@ Partial Class frmSettings
         Me.PanelControl1.Controls.Add(Me.txtLeadOuts)
         Me.PanelControl1.Controls.Add(Me.LabelControl1)
         Me.PanelControl1.Controls.Add(Me.txtLeadIns)
-        Me.PanelControl1.Controls.Add(Me.lblCompName)
+        Me.PanelControl1.Controls.Add(Me.lblPartnerID)
         Me.PanelControl1.Controls.Add(Me.txtPartnerID)
         Me.PanelControl1.Location = New System.Drawing.Point(-3, 46)
         Me.PanelControl1.Name = "PanelControl1"
@@ -155,15 +155,15 @@ Partial Class frmSettings
         Me.txtLeadIns.Size = New System.Drawing.Size(78, 25)
         Me.txtLeadIns.TabIndex = 35
         '
-        'lblCompName
+        'lblPartnerID
         '
-        Me.lblCompName.Appearance.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblCompName.Location = New System.Drawing.Point(15, 14)
-        Me.lblCompName.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
-        Me.lblCompName.Name = "lblCompName"
-        Me.lblCompName.Size = New System.Drawing.Size(64, 16)
-        Me.lblCompName.TabIndex = 34
-        Me.lblCompName.Text = "Partner ID"
+        Me.lblPartnerID.Appearance.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblPartnerID.Location = New System.Drawing.Point(15, 14)
+        Me.lblPartnerID.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.lblPartnerID.Name = "lblPartnerID"
+        Me.lblPartnerID.Size = New System.Drawing.Size(64, 16)
+        Me.lblPartnerID.TabIndex = 34
+        Me.lblPartnerID.Text = "Partner ID"
         '
         'txtPartnerID
         '
@@ -262,12 +262,12 @@ Partial Class frmSettings
 
     End Sub
     Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
-    Friend WithEvents lblCompanyName As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblTitle As DevExpress.XtraEditors.LabelControl
     Friend WithEvents pbHeader As System.Windows.Forms.PictureBox
     Friend WithEvents cmdOK As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents cmdCancel As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
-    Friend WithEvents lblCompName As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblPartnerID As DevExpress.XtraEditors.LabelControl
     Friend WithEvents txtPartnerID As DevExpress.XtraEditors.TextEdit
     Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents txtLeadOuts As DevExpress.XtraEditors.TextEdit

@@ -27,7 +27,7 @@ Public Class frmSettings
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         Me.Close()
     End Sub
-    Private Sub lblCompName_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblCompName.DoubleClick
+    Private Sub lblPartnerID_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblPartnerID.DoubleClick
         ' The designer leaves txtPartnerID disabled; double-clicking its label is the only way to
         ' unlock it.
         txtPartnerID.Enabled = True

@@ -210,7 +210,7 @@ Public Class MainWindowTests
         Using r As New Robot(
                 Robot.OnForm(Of frmSettings)(Sub(f)
                                                  Locked = Not f.txtPartnerID.Enabled
-                                                 GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.lblCompName, {EventArgs.Empty})
+                                                 GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.lblPartnerID, {EventArgs.Empty})
                                                  f.txtPartnerID.Text = "77"
                                                  f.txtLeadIns.Text = "["
                                                  f.txtLeadOuts.Text = "]"
