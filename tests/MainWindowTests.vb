@@ -1,6 +1,6 @@
 Imports BraleRo
 
-''' <summary>The main window's jobs: file list, document type, upload, users, last documents, settings.</summary>
+''' <summary>The main window: file list, document type, upload, users, last documents, settings.</summary>
 Public Class MainWindowTests
 
     Private Shared Function Deposited(ByVal Name As String) As String

@@ -1,4 +1,4 @@
-''' <summary>The service calls the jobs rest on, through clsPriroro and the real proxies, against the stand-in server.</summary>
+''' <summary>The service calls the program makes, through clsPriroro and the real proxies, against the stand-in server.</summary>
 Public Class ServiceTests
 
     <Fact>
