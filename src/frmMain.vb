@@ -200,7 +200,7 @@ Public Class frmMain
             If hitInfo.Column.FieldName = "status" Then
                 ' determine hint text from object
                 Dim obj As DataRow
-                obj = gvFiles.GetDataRow(hitInfo.RowHandle())
+                obj = gvFiles.GetDataRow(hitInfo.RowHandle)
 
                 ' A negative handle means the mouse is not over a data row.
                 If hitInfo.RowHandle < 0 Then Exit Sub
